@@ -75,6 +75,7 @@ Public Class Form1
                 ' message.
                 Return
             End If
+            int += 1
         Else
             int = 0
         End If
@@ -169,7 +170,7 @@ Public Class Form1
                 PrintWindow(hWnd, canvas.GetHdc(), 0)
             End Using
             ' Bitmapをクリップボードにコピーする
-            Clipboard.SetImage(bmp)
+            Clipboard.SetImage(New Bitmap(bmp))
             bmp.Dispose()
         End If
     End Sub
