@@ -122,6 +122,7 @@ namespace Wscnt
                     {
                         // ファイルのインポート
                         arr = System.Text.RegularExpressions.Regex.Split(sr.ReadToEnd(), @"\r\n|\n");
+                        i = arr.Length - 1;
                     }
 
                     // ファイルを閉じる
