@@ -79,7 +79,7 @@ Public Class Form4
         s2d = "##"
         s2 = "　"
         Text3.Text = "0"
-        Dim sp As Long
+        Dim sp As Integer
         sp = 1
         While True
             xp = InStr(sp, s0, s2)
@@ -665,13 +665,13 @@ L0:
             ' so LF CR and CR LF both become a single CRLF. A lone CR also becomes CRLF.
             While nPos > 2
                 If Mid(s1, nPos - 1, 1) = vbLf Then
-                    s2 = s2 + vbCrLf + Left(s1, nPos - 2)
+                    s2 = s2 + vbCrLf + Strings.Left(s1, nPos - 2)
                     s1 = Mid(s1, nPos + 1)
                 ElseIf (Mid(s1, nPos + 1, 1) = vbLf) Then
-                    s2 = s2 + vbCrLf + Left(s1, nPos - 1)
+                    s2 = s2 + vbCrLf + Strings.Left(s1, nPos - 1)
                     s1 = Mid(s1, nPos + 2)
                 Else
-                    s2 = s2 + vbCrLf + Left(s1, nPos - 1)
+                    s2 = s2 + vbCrLf + Strings.Left(s1, nPos - 1)
                     s1 = Mid(s1, nPos + 1)
                 End If
                 nPos = InStr(s1, vbCr)
@@ -686,13 +686,13 @@ L0:
             nPos = InStr(s1, vbLf)
             While nPos > 2
                 If Mid(s1, nPos - 1, 1) = vbCr Then
-                    s2 = s2 + vbCrLf + Left(s1, nPos - 2)
+                    s2 = s2 + vbCrLf + Strings.Left(s1, nPos - 2)
                     s1 = Mid(s1, nPos + 1)
                 ElseIf (Mid(s1, nPos + 1, 1) = vbCr) Then
-                    s2 = s2 + vbCrLf + Left(s1, nPos - 1)
+                    s2 = s2 + vbCrLf + Strings.Left(s1, nPos - 1)
                     s1 = Mid(s1, nPos + 2)
                 Else
-                    s2 = s2 + vbCrLf + Left(s1, nPos - 1)
+                    s2 = s2 + vbCrLf + Strings.Left(s1, nPos - 1)
                     s1 = Mid(s1, nPos + 1)
                 End If
                 nPos = InStr(s1, vbLf)

@@ -76,90 +76,7 @@ Public Class Form6
 
         For i As Integer = 0 To List1.Items.Count - 1
             If List1.GetSelected(i) = True Then
-                s = ""
-                s = Form1.Drive1.Drive
-                s &= vbCrLf & Form1.Dir1.Path
-                s &= vbCrLf & Form1_Text1(0).Text
-                s &= vbCrLf & Form1_Text1(1).Text
-                s &= vbCrLf & Form1_Text1(2).Text
-                s &= vbCrLf & Form1_Text1(3).Text
-                s &= vbCrLf & Form1_Pt(0).Text
-                s &= vbCrLf & Form1.Exe.Text
-
-                s &= vbCrLf & Form1_Ia(0).Text
-                s &= vbCrLf & Form1_Ib(0).Text
-                s &= vbCrLf & Form1_Ic(0).Text
-                s &= vbCrLf & Form1_Id(0).Text
-                s &= vbCrLf & Form1_Oa(0).Text
-                s &= vbCrLf & Form1_Ob(0).Text
-                s &= vbCrLf & Form1_Oc(0).Text
-                s &= vbCrLf & Form1_Od(0).Text
-                s &= vbCrLf & Form1_Oe(0).Text
-                s &= vbCrLf & Form1_Oft(0).Text
-                s &= vbCrLf & Form1_Og(0).Text
-
-                If Form1_Option6(0).Checked = True Then
-                    i20 = 0
-                Else
-                    i20 = 1
-                End If
-
-                ' If no Option2 button is checked, i2 keeps whatever value it held before.
-                If Form1_Option2(0).Checked = True Then
-                    i2 = 0
-                ElseIf Form1_Option2(1).Checked = True Then
-                    i2 = 1
-                ElseIf Form1_Option2(2).Checked = True Then
-                    i2 = 2
-                ElseIf Form1_Option2(3).Checked = True Then
-                    i2 = 3
-                End If
-
-                If Form1.Check1.Checked = False Then
-                    i4 = 0
-                Else
-                    i4 = 1
-                End If
-
-                If Form1_Check4(0).Checked = False Then
-                    i40 = 0
-                Else
-                    i40 = 1
-                End If
-                If Form1_Check4(1).Checked = False Then
-                    i41 = 0
-                Else
-                    i41 = 1
-                End If
-                If Form1_Check4(2).Checked = False Then
-                    i42 = 0
-                Else
-                    i42 = 1
-                End If
-                ' These flags are written on one line, separated by spaces, in this fixed order.
-                ' Changing the order changes the text layout.
-                s &= vbCrLf & i42.ToString & " " & i41.ToString & " " & i40.ToString & " " & i20.ToString & " " & i2.ToString & " " & i3.ToString & " " & i4.ToString
-
-                s &= vbCrLf & Form1_Sb(2).Text
-                s &= vbCrLf & Form1_Sb(1).Text
-                s &= vbCrLf & Form1_Sb(0).Text
-
-                Dim iv As Integer
-                ' Only rows whose Ia field is not empty are written, so row numbers are not kept.
-                ' Rows 1, 26, 51 and 76 start the four groups of 25 selected by Option5.
-                For iv = 1 To 100
-                    If Form1_Ia(iv).Text <> "" Then
-                        If iv = 1 Then Form1_Option5(0).Checked = True
-                        If iv = 26 Then Form1_Option5(1).Checked = True
-                        If iv = 51 Then Form1_Option5(2).Checked = True
-                        If iv = 76 Then Form1_Option5(3).Checked = True
-                        s &= vbCrLf & Form1_Pt(iv).Text
-                        s &= vbCrLf & Form1_Ia(iv).Text
-                        s &= vbCrLf & Form1_Ib(iv).Text
-                        s &= vbCrLf & Form1_Ic(iv).Text
-                        s &= vbCrLf & Form1_Id(iv).Text
-                    End If
-                Next
+                s = PthText()
 
                 Clipboard.Clear()
                 Clipboard.SetText(s)
@@ -183,8 +100,8 @@ Public Class Form6
                         ' The copies run from the highest number down. For example, with
                         ' Text2(1)=5 and Text2(0)=3, 005 goes to 006, then 004 to 005, so no file
                         ' is overwritten before it has been copied.
-                        si = s & "Wsbch.pth-" & Format((CInt(Form1_Text2(1).Text) - m + 1), "000")
-                        sd = s & "Wsbch.pth-" & Format((CInt(Form1_Text2(1).Text) - m + 2), "000")
+                        si = sp & "Wsbch.pth-" & Format((CInt(Form1_Text2(1).Text) - m + 1), "000")
+                        sd = sp & "Wsbch.pth-" & Format((CInt(Form1_Text2(1).Text) - m + 2), "000")
                         ret = CopyFile(si, sd, False)
                     Next
                 End If
