@@ -7,6 +7,6 @@ runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tool
 export MONO_IOMAP=all
 status=0
 for t in */tests/bin/Debug/net48/*.Tests.dll; do
-    mono "$runner" "$t" -parallel none -noshadow || status=1
+    timeout 900 mono "$runner" "$t" -parallel none -noshadow || status=1
 done
 exit $status

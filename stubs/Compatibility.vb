@@ -69,6 +69,10 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         ' The folders from the root down to the current one, then the current one's subfolders.
         Private Sub List()
             paths.Clear()
+            ' A folder removed meanwhile gives way to the nearest one left.
+            Do Until Directory.Exists(current)
+                current = System.IO.Path.GetDirectoryName(current)
+            Loop
             Dim d As DirectoryInfo = New DirectoryInfo(current)
             Do While d IsNot Nothing
                 paths.Insert(0, d.FullName)
@@ -111,6 +115,7 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
         Public Overrides Sub Refresh()
             Items.Clear()
+            If Not Directory.Exists(folder) Then Return
             Dim files As String() = Directory.GetFiles(folder)
             Array.Sort(files, StringComparer.Ordinal)
             For Each f As String In files

@@ -122,6 +122,7 @@ Public Class Form1
         Form4.Show()
         Form4_Text2(0).Text = fld.Text
         Form4_Text2(1).Text = nam.Text
+        Form4.Form4_Resize(Nothing, Nothing)
         Fstart = IO.File.ReadAllText(s1, System.Text.Encoding.GetEncoding("shift_jis"))
         Form4.RichText1.Text = Fstart
         Dim dInfo As IO.FileInfo = New IO.FileInfo(s1)

@@ -328,6 +328,7 @@ Partial Class Form4
         Me.Command12.Font = New System.Drawing.Font("Wingdings 3", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(2, Byte))
         Me.Command12.Location = New System.Drawing.Point(284, 60)
         Me.Command12.Name = "Command12"
+        Me.Command12.Visible = False
         Me.Command12.Size = New System.Drawing.Size(34, 26)
         Me.Command12.TabIndex = 268
         Me.Command12.Text = "Q"
@@ -339,6 +340,7 @@ Partial Class Form4
         Me.Command7.Image = My.Resources.Resources.new_pro32
         Me.Command7.Location = New System.Drawing.Point(247, 59)
         Me.Command7.Name = "Command7"
+        Me.Command7.Visible = False
         Me.Command7.Size = New System.Drawing.Size(34, 24)
         Me.Command7.TabIndex = 1393
         Me.Command7.UseVisualStyleBackColor = False
@@ -353,6 +355,7 @@ Partial Class Form4
         Me.Drive1.FormattingEnabled = True
         Me.Drive1.Location = New System.Drawing.Point(0, 61)
         Me.Drive1.Name = "Drive1"
+        Me.Drive1.Visible = False
         Me.Drive1.Size = New System.Drawing.Size(248, 21)
         Me.Drive1.TabIndex = 1394
         '
@@ -363,6 +366,7 @@ Partial Class Form4
         Me.Dir1.IntegralHeight = False
         Me.Dir1.Location = New System.Drawing.Point(0, 83)
         Me.Dir1.Name = "Dir1"
+        Me.Dir1.Visible = False
         Me.Dir1.Size = New System.Drawing.Size(318, 649)
         Me.Dir1.TabIndex = 1395
         '
@@ -438,6 +442,7 @@ Partial Class Form4
         Me.Controls.Add(Me.Text1)
         Me.Controls.Add(Me.RichText1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
         Me.Name = "Form4"
         Me.Text = "Edit"
         Me.ContextMenuStrip1.ResumeLayout(False)

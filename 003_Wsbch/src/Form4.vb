@@ -38,7 +38,7 @@ Public Class Form4
     End Sub
 
 
-    Private Sub Form4_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+    Friend Sub Form4_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
         If Me.Width < 930 Then Me.Width = 930
         If Me.Height < 805 Then Me.Height = 805
 
