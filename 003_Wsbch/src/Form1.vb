@@ -7,7 +7,7 @@ Public Class Form1
         msg11 = "The file cannot be written."
         msg13 = "Delete?"
         msg14 = "The file exists. Overwrite it with the renamed file?"
-        msg16 = "Load the selected settings." & vbCrLf & "Yes: save the current ones over the latest history." & vbCrLf & "No: save them as a new history."
+        msg16 = "Load the selected settings." & vbCrLf & "Yes: record them over the latest history." & vbCrLf & "No: record them as a new history."
         msg17 = "Path Search"
         msg32 = "New folder name"
         msg33 = "New folder"

@@ -227,13 +227,13 @@ Public Class Form6
         'リストボックスにファイル名一覧を表示する
         Dim cox As Integer = colFileList.Count
         For i As Integer = 1 To cox
-            ' The name is lowercased, so the cnt/mnt filter ignores case. Zero-length files are
+            ' The filter reads the name lowercased, so it ignores case. Zero-length files are
             ' also left out, which Form6_Load does not do.
             s1 = colFileList(i).ToLower
 
             If s1.Contains("cnt") = False And s1.Contains("mnt") = False Then
-                Dim FI = New FileInfo(si & s1)
-                If FI.Length > 0 Then List1.Items.Add(Format(FI.LastWriteTime, "yyyy/MM/dd  hh:mm") & "  " & s1)
+                Dim FI = New FileInfo(si & colFileList(i))
+                If FI.Length > 0 Then List1.Items.Add(Format(FI.LastWriteTime, "yyyy/MM/dd  hh:mm") & "  " & colFileList(i))
             End If
         Next
 
