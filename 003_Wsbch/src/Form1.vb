@@ -74,10 +74,13 @@ Public Class Form1
             AddHandler opt.CheckedChanged, AddressOf Option5_CheckedChanged
         Next
         Combo1.SelectedIndex = 0
-        File1.Path = Dir1.Path
-        Cdrive = Drive1.Drive
-        Cdir = Dir1.Path
+        Dir1_Change(Nothing, Nothing)
     End Sub
+
+    ' The input and output boxes of entry i, Ia to Og.
+    Private Function Cols(ByVal i As Integer) As TextBox()
+        Return {Form1_Ia(i), Form1_Ib(i), Form1_Ic(i), Form1_Id(i), Form1_Oa(i), Form1_Ob(i), Form1_Oc(i), Form1_Od(i), Form1_Oe(i), Form1_Oft(i), Form1_Og(i)}
+    End Function
 
     ' Scrolls the ticked page of 25 entries to the top of the list.
     Private Sub Option5_CheckedChanged(sender As Object, e As EventArgs)
@@ -104,11 +107,10 @@ Public Class Form1
             Form1_Commandi(kb).Text = "*"
         Next kb
         Form1_Commandi(txtNo).Text = "="
-        Dim cols As TextBox() = {Form1_Ia(txtNo), Form1_Ib(txtNo), Form1_Ic(txtNo), Form1_Id(txtNo), Form1_Oa(txtNo), Form1_Ob(txtNo), Form1_Oc(txtNo), Form1_Od(txtNo), Form1_Oe(txtNo), Form1_Oft(txtNo), Form1_Og(txtNo)}
         Dim k As Integer = Array.FindIndex(Form1_Option3, Function(o) o.Checked)
         Dim fld As TextBox = Form1_Pt(txtNo)
         If k >= 1 And k <= 3 And txtNo > 0 AndAlso Form1_Check4(k - 1).Checked Then fld = Form1_Sb(k - 1)
-        Chck(0, Form4.RichText1.Width + 50, fld, cols(k))
+        Chck(0, Form4.RichText1.Width + 50, fld, Cols(txtNo)(k))
     End Sub
 
     ' Opens folder & name in Form4; lchck = 1 when there is nothing to open.
@@ -154,7 +156,7 @@ Public Class Form1
         Next
         Form1_Pt(0).Text = ln(6)
         Exe.Text = ln(7)
-        Dim row0 As TextBox() = {Form1_Ia(0), Form1_Ib(0), Form1_Ic(0), Form1_Id(0), Form1_Oa(0), Form1_Ob(0), Form1_Oc(0), Form1_Od(0), Form1_Oe(0), Form1_Oft(0), Form1_Og(0)}
+        Dim row0 As TextBox() = Cols(0)
         For k = 0 To 10
             row0(k).Text = ln(8 + k)
         Next
@@ -172,7 +174,7 @@ Public Class Form1
         ' Entry groups of five lines fill entries 1, 2, ...; the rest are cleared.
         For i = 1 To 100
             Dim j As Integer = 23 + 5 * (i - 1)
-            Dim row As TextBox() = {Form1_Pt(i), Form1_Ia(i), Form1_Ib(i), Form1_Ic(i), Form1_Id(i), Form1_Oa(i), Form1_Ob(i), Form1_Oc(i), Form1_Od(i), Form1_Oe(i), Form1_Oft(i), Form1_Og(i)}
+            Dim row As TextBox() = {Form1_Pt(i)}.Concat(Cols(i)).ToArray()
             For k = 0 To 11
                 If k < 5 And j + 4 < ln.Length Then
                     row(k).Text = ln(j + k)
