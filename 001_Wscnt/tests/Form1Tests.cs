@@ -88,7 +88,7 @@ namespace Wscnt.Tests
             form.Read();
             Assert.Equal(1, form.kread);
             Assert.Equal(0, form.mcnt);
-            Assert.Equal(0, form.ListBox1.Items.Count);
+            Assert.Empty(form.ListBox1.Items);
         }
 
         [Fact]

@@ -63,9 +63,6 @@ Public Class PathSearchTests
 
     <Fact>
     Public Sub ExecLoadsSettingsAndKeepsTheEarlierOnes()
-        fx.Main.Exe.Text = "before"
-        Form1_Ia(1).Text = "one.dat"
-        Dim saved As String = PthText()
         fx.Main.Exe.Text = "loaded"
         Form1_Ia(1).Text = "two.dat"
         Form1_Ia(2).Text = "three.dat"
@@ -74,6 +71,7 @@ Public Class PathSearchTests
         fx.Main.Exe.Text = "before"
         Form1_Ia(1).Text = "one.dat"
         Form1_Ia(2).Text = ""
+        Dim saved As String = PthText()
         Exec("set.pth", DialogResult.Yes)
         Assert.False(Form6.Visible)
         Assert.Equal({"loaded", "two.dat", "three.dat"}, {fx.Main.Exe.Text, Form1_Ia(1).Text, Form1_Ia(2).Text})
