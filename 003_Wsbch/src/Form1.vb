@@ -45,7 +45,7 @@ Public Class Form1
             box.Controls.Add(Form1_Commandi(i))
             box.Controls.Add(Form1_Checki(i))
             box.Controls.Add(Form1_Pt(i))
-            Dim cols As TextBox() = {Form1_Ia(i), Form1_Ib(i), Form1_Ic(i), Form1_Id(i), Form1_Oa(i), Form1_Ob(i), Form1_Oc(i), Form1_Od(i), Form1_Oe(i), Form1_Oft(i), Form1_Og(i)}
+            Dim cols(10) As TextBox
             For k = 0 To 10
                 cols(k) = New TextBox With {.Location = New Point(238 + 78 * k, y), .Size = New Size(76, 19)}
                 box.Controls.Add(cols(k))
