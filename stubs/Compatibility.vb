@@ -16,12 +16,13 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             SelectedIndex = 0
         End Sub
 
-        ' A drive spec that names no listed drive selects the drive that holds it.
+        ' A drive spec that names no listed drive selects the drive that holds it; Nothing is "".
         Public Property Drive As String
             Get
                 Return CStr(SelectedItem)
             End Get
             Set(value As String)
+                value = If(value, "")
                 Dim index As Integer = Items.IndexOf(value)
                 If index < 0 Then
                     index = 0

@@ -59,7 +59,7 @@ Public Class Form4
         If ty <> "" Then
             ' Only a name that starts with wsf, wsr or wsb and ends with dat shows the help pane:
             ' 620 for the editor and 293 for the help, plus DemW each.
-            If (ty.Substring(0, 3) = "wsf" Or ty.Substring(0, 3) = "wsr" Or ty.Substring(0, 3) = "wsb") And ty.Substring(Len(ty) - 3, 3) = "dat" Then
+            If (Strings.Left(ty, 3) = "wsf" Or Strings.Left(ty, 3) = "wsr" Or Strings.Left(ty, 3) = "wsb") And Strings.Right(ty, 3) = "dat" Then
                 RichText1.Width = 620 + DemW
                 RichText2.Width = 293 + DemW
             End If
@@ -1270,7 +1270,7 @@ L1:
         RichText1.Width = 913 + DemW
         RichText2.Width = 0 + DemW
         If ty <> "" Then
-            If (ty.Substring(0, 3) = "wsf" Or ty.Substring(0, 3) = "wsr" Or ty.Substring(0, 3) = "wsb") And ty.Substring(Len(ty) - 3, 3) = "dat" Then
+            If (Strings.Left(ty, 3) = "wsf" Or Strings.Left(ty, 3) = "wsr" Or Strings.Left(ty, 3) = "wsb") And Strings.Right(ty, 3) = "dat" Then
                 RichText1.Width = 620 + DemW
                 RichText2.Width = 293 + DemW
             End If

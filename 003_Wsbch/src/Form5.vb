@@ -70,10 +70,10 @@ Return10:
             ch = LCase(s2) Like LCase(RichText1.Text)
             If ch = True Then
                 s1 = Mid(s1, 1, i - 1) & RichText2.Text & Mid(s1, i + Len(RichText1.Text), Len(s1) - i - Len(RichText1.Text) + 1)
-                ' k is the position of the replacement's last character, where scanning resumes.
-                ' For "aXa" with find "a" and replace "bb", s1 becomes "bbXa" and k is 2.
-                k = Len(Mid(s1, 1, i - 1) & RichText2.Text)
-                If i <= Len(s1) - Len(RichText1.Text) Then
+                ' k is the first position after the replacement, where scanning resumes.
+                ' For "aXa" with find "a" and replace "bb", s1 becomes "bbXa" and k is 3.
+                k = Len(Mid(s1, 1, i - 1) & RichText2.Text) + 1
+                If k <= Len(s1) - Len(RichText1.Text) + 1 Then
                     GoTo Return10
                 Else
                     Exit For

@@ -55,6 +55,13 @@ Public Class EditTests
     End Sub
 
     <Fact>
+    Public Sub OpensAFileWithAShortName()
+        SetEntry(4, "ab", "two")
+        Open(4)
+        Assert.Equal({"ab", "two"}, {Form4.Text2_1.Text, Form4.RichText1.Text})
+    End Sub
+
+    <Fact>
     Public Sub OpenTakesTheSharedFolderOfTheTickedColumn()
         Dim other As String = fx.NewFolder() & "/"
         File.WriteAllText(other & "b.dat", "shared", sjis)

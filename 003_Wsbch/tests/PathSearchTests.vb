@@ -138,6 +138,10 @@ Public Class PathSearchTests
         File.WriteAllText(Path.Combine(dir, "new.pth"), "x")
         Form6.Command2.PerformClick()
         Assert.Contains(dir, Form6.Dir1.Path)
+        ' The program's folder, with no drive letter and no file listed yet: the root.
+        s1 = Nothing
+        Form6.Command3.PerformClick()
+        Assert.Equal("/", Form6.Dir1.Path)
         Form6.Command1.PerformClick()
         Assert.False(Form6.Visible)
         Assert.True(fx.Main.Visible)

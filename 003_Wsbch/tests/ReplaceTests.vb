@@ -26,6 +26,23 @@ Public Class ReplaceTests
     End Sub
 
     <Fact>
+    Public Sub ExecGoesOnAfterAReplacementThatMatchesAgain()
+        Form4.RichText1.Text = "bee line"
+        Form4.RichText1.SelectionLength = 0
+        Form5.RichText1.Text = "e"
+        Form5.RichText2.Text = "E"
+        Form5.Command1.PerformClick()
+        Assert.Equal("bEE linE", Form4.RichText1.Text)
+        ' With nothing as the replacement, a match at the very end goes too.
+        Form4.RichText1.Text = "aaa"
+        Form4.Command11.PerformClick()
+        Form5.RichText1.Text = "a"
+        Form5.RichText2.Text = ""
+        Form5.Command1.PerformClick()
+        Assert.Equal("", Form4.RichText1.Text)
+    End Sub
+
+    <Fact>
     Public Sub TheTwoBoxesTools()
         Form5.RichText1.Text = "one" & vbCrLf & "two"
         Form5.RichText2.Text = "x"
