@@ -8,13 +8,14 @@ namespace Wscnt
     {
         public void Read()
         {
+            System.IO.StreamReader sr = null;
             try
             {
                 while (true)
                 {
                     System.Text.Encoding enc = System.Text.Encoding.GetEncoding("shift_jis");
                     var fs = new System.IO.FileStream(path, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite);
-                    var sr = new System.IO.StreamReader(fs, enc);
+                    sr = new System.IO.StreamReader(fs, enc);
                     System.IO.FileInfo fl = new System.IO.FileInfo(path);
                     long buffile;
                     // The smaller 10000000-character buffer is used only on the first read and
@@ -104,12 +105,22 @@ namespace Wscnt
                             // 行の格納用配列に行分割した配列のうち終端の空行以外を格納する
                             for (int k = 0, loopTo1 = arr1.Length - 2; k <= loopTo1; k++)
                             {
+                                // arr doubles before it fills, so one slot is always free after the lines.
+                                if (i + 1L == arr.Length)
+                                    arr = (string[])Utils.CopyArray(arr, new string[arr.Length * 2]);
                                 arr[(int)i] = arr1[k];
                                 i += 1L;
                             }
 
                             // 終端の空行は次回の結合のために保管する
                             Temp = arr1[arr1.Length - 1];
+                        }
+
+                        // A last line without a line break is stored too.
+                        if (Temp != "")
+                        {
+                            arr[(int)i] = Temp;
+                            i += 1L;
                         }
 
                         // 行の格納用配列を要素数に合わせて再定義する
@@ -213,18 +224,20 @@ namespace Wscnt
             {
                 // 他のプロセスが使用中のファイルを開こうとした時のエラー対応
                 // エラー処理
+                sr?.Close();
                 kskp = 1;
                 ncnt = (int)System.Math.Round(System.Math.Max(ncnt0, 1d));
             }
         }
         public void Read1()
         {
+            System.IO.StreamReader sr = null;
             try
             {
                 System.Text.Encoding enc = System.Text.Encoding.GetEncoding("shift_jis");
                 var fs = new System.IO.FileStream(path1, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite);
                 System.IO.FileInfo fl = new System.IO.FileInfo(path1);
-                var sr = new System.IO.StreamReader(fs, enc);
+                sr = new System.IO.StreamReader(fs, enc);
                 // Read1 follows the same steps for path1 in one whole read, and shows msg_c6 as a
                 // warning instead of skipping silently.
                 if (fl.Length > 4294967295L)
@@ -290,6 +303,7 @@ namespace Wscnt
             }
             catch (System.Exception)
             {
+                sr?.Close();
             }
         }
         private void CheckBox4_DragEnter(object sender, System.Windows.Forms.DragEventArgs e)

@@ -107,6 +107,21 @@ namespace Wscnt.Tests
         }
 
         [Fact]
+        public void ChunkedReadKeepsTheLastLineOfMoreThanFiveMillion()
+        {
+            // 5000003 lines in 10000013 characters, the end marker without a line break.
+            var text = new StringBuilder("A 5000001\n");
+            text.Insert(text.Length, "b\n", 5000001).Append("c");
+            form.path = Write("many.cnt", text.ToString());
+            form.CheckBox1.Checked = true;
+            form.Read();
+            Assert.Equal(0, form.kskp);
+            Assert.Equal(1, form.kread);
+            Assert.Equal(2, form.mcnt);
+            Assert.Equal(new[] { 0, 0, 5000002 }, form.nrr.Take(3));
+        }
+
+        [Fact]
         public void ReadOfAFileOver4GBIsSkipped()
         {
             string file = Path.Combine(dir, "huge.cnt");
