@@ -1,4 +1,4 @@
-/* Stand-in for user32.dll's FindWindow and PrintWindow on X11 (Mono loads it as libuser32.so). */
+/* Stand-in for user32.dll's FindWindow, GetWindowRect and PrintWindow on X11 (Mono loads it as libuser32.so). */
 #include <X11/Xlib.h>
 #include <X11/Xutil.h>
 #include <dlfcn.h>
@@ -44,6 +44,26 @@ void *FindWindow(const char *class_name, const char *title)
     if (!d || !title)
         return NULL;
     return (void *)(uintptr_t)find(d, DefaultRootWindow(d), title);
+}
+
+typedef struct { int left, top, right, bottom; } rect_t;
+
+/* The window's place on the screen and its outer size. */
+int GetWindowRect(void *hwnd, rect_t *rect)
+{
+    Display *d = open_display();
+    XWindowAttributes attr;
+    Window child;
+    int x, y;
+
+    if (!d || !XGetWindowAttributes(d, (Window)(uintptr_t)hwnd, &attr))
+        return 0;
+    XTranslateCoordinates(d, (Window)(uintptr_t)hwnd, attr.root, 0, 0, &x, &y, &child);
+    rect->left = x;
+    rect->top = y;
+    rect->right = x + attr.width;
+    rect->bottom = y + attr.height;
+    return 1;
 }
 
 /* hdc is the libgdiplus graphics that Mono's Graphics.GetHdc hands out. */

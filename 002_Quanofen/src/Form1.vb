@@ -45,8 +45,7 @@ Public Class Form1
         Dim item As NetworkInterface
 
 
-        ' There are exactly 20 rows, and any loop that fills more than 20 indexes past the arrays
-        ' and throws.
+        ' There are exactly 20 rows; the loops below stop once all 20 are filled.
         For int = 0 To 19
             ArrTextBox(int).Text = ""
             ArrTextBox1(int).Text = ""
@@ -62,6 +61,7 @@ Public Class Form1
                 If item.OperationalStatus = OperationalStatus.Up Then
                     '物理アドレスの取得
                     Dim physAddr As PhysicalAddress = item.GetPhysicalAddress()
+                    If int = 19 Then Exit For
                     int += 1
                     ArrTextBox(int).Text = physAddr.ToString()
                     If ArrTextBox(int).Text <> "" Then
@@ -83,6 +83,7 @@ Public Class Form1
         objquery = GetObject("winmgmts:" & "\\.\root\cimv2")
         objenum = objquery.ExecQuery("SELECT * FROM Win32_PNPEntity where DeviceID Like ""USB%""")
         For Each obj In objenum
+            If int = 20 Then Exit For
             strary = Split(obj.PNPDeviceID, " ¥ ")
             strary = Split(strary(UBound(strary)), " & ")
             ArrTextBox1(int).Text = strary(0)
@@ -163,8 +164,10 @@ Public Class Form1
         ' When no window has this title, nothing is copied.
         If hWnd <> IntPtr.Zero Then
             ' ウィンドウが見つかった場合
-            Dim bmp As New Bitmap(Me.Width, Me.Height)
-            ' The bitmap is sized to this form's outer size, not to the window that was found.
+            Dim rect As RECT
+            GetWindowRect(hWnd, rect)
+            ' The bitmap takes the outer size of the window that was found.
+            Dim bmp As New Bitmap(rect.Right - rect.Left, rect.Bottom - rect.Top)
             Using canvas As Graphics = Graphics.FromImage(bmp)
                 ' ウィンドウの内容をBitmapに描画する
                 PrintWindow(hWnd, canvas.GetHdc(), 0)
@@ -187,4 +190,17 @@ Public Class Form1
     <DllImport("user32.dll")>
     Private Shared Function PrintWindow(hWnd As IntPtr, hdcBlt As IntPtr, nFlags As UInt32) As Boolean
     End Function
+    '------------------------------------------------------------------------------
+    ' GetWindowRect 関数
+    '------------------------------------------------------------------------------
+    <DllImport("user32.dll")>
+    Private Shared Function GetWindowRect(hWnd As IntPtr, ByRef lpRect As RECT) As Boolean
+    End Function
+
+    Private Structure RECT
+        Public Left As Integer
+        Public Top As Integer
+        Public Right As Integer
+        Public Bottom As Integer
+    End Structure
 End Class

@@ -68,6 +68,13 @@ Public Class Form1Tests
         Assert.Equal({"USB\VID_1050&PID_0407\0001234", "USB\VID_046D&PID_C52B\1-2", "USB\VID_18D1&PID_4EE7\ABC", ""},
                      labels.Skip(n).Take(4).Select(Function(t) t.Text))
         Assert.All(labels.Take(n), Sub(t) Assert.NotEqual("", t.Text))
+        ' More devices than rows: the rows fill up and the rest are left out.
+        For i As Integer = 4 To 23
+            AddDevice("1-" & i, "1050", "0407", "K" & i)
+        Next
+        form.Button_reset.PerformClick()
+        Assert.NotEqual("", form.TextBox19.Text)
+        Assert.NotEqual("", form.TextBox39.Text)
     End Sub
 
     <Fact>
@@ -77,22 +84,37 @@ Public Class Form1Tests
         Assert.Equal("ABC", Clipboard.GetText())
     End Sub
 
+    ' Mono's Clipboard.GetImage gives nothing back in the same process: read the image it holds.
+    Private Shared Function ClipboardImage() As Bitmap
+        Dim x11 As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+        Dim data As Object = x11.GetField("Clipboard", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
+        Dim source As Reflection.FieldInfo = data.GetType().GetField("image_source", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Return CType(source.GetValue(data), Bitmap)
+    End Function
+
     <Fact>
     Public Sub CaptureCopiesWindowImage()
         Clipboard.Clear()
         form.Button_capture.PerformClick()
-        ' Mono's Clipboard.GetImage gives nothing back in the same process: read the image it holds.
-        Dim x11 As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
-        Dim data As Object = x11.GetField("Clipboard", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
-        Dim source As Reflection.FieldInfo = data.GetType().GetField("image_source", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        Using image As Bitmap = CType(source.GetValue(data), Bitmap)
-            Assert.Equal(form.Size, image.Size)
+        Using image As Bitmap = ClipboardImage()
+            ' With no window manager, the X window that has the title holds just the client area.
+            Assert.Equal(form.ClientSize, image.Size)
             ' The Check button's face is drawn, so the image is not one colour.
             Dim colours As New HashSet(Of Integer)
             For x As Integer = 0 To image.Width - 1 Step 7
                 colours.Add(image.GetPixel(x, 40).ToArgb())
             Next
             Assert.True(colours.Count > 2)
+        End Using
+        ' The image takes the size of the window found, here another one of that title.
+        Using other As New Form With {.Text = "DalteLio", .Size = New Size(300, 200)}
+            other.Show()
+            form.Text = "x"
+            Application.DoEvents()
+            form.Button_capture.PerformClick()
+            Using image As Bitmap = ClipboardImage()
+                Assert.Equal(other.ClientSize, image.Size)
+            End Using
         End Using
     End Sub
 
