@@ -129,7 +129,7 @@ Public Class Form1
         Form4.RichText1.Text = Fstart
         Dim dInfo As IO.FileInfo = New IO.FileInfo(s1)
         Dim st As String
-        If dInfo.Attributes = IO.FileAttributes.ReadOnly Then
+        If (dInfo.Attributes And IO.FileAttributes.ReadOnly) = IO.FileAttributes.ReadOnly Then
             st = "Read Only"
         Else
             st = "Read/Write"

@@ -58,10 +58,10 @@ Public Class Form4
         RichText2.Width = 0 + DemW
         If ty <> "" Then
             ' Only a name that starts with wsf, wsr or wsb and ends with dat shows the help pane:
-            ' 620 for the editor and 293 for the help, plus DemW each.
+            ' 620 plus DemW for the editor and 293 for the help.
             If (Strings.Left(ty, 3) = "wsf" Or Strings.Left(ty, 3) = "wsr" Or Strings.Left(ty, 3) = "wsb") And Strings.Right(ty, 3) = "dat" Then
                 RichText1.Width = 620 + DemW
-                RichText2.Width = 293 + DemW
+                RichText2.Width = 293
             End If
         End If
 
@@ -157,8 +157,8 @@ Public Class Form4
                 Exit Sub
             Case Else
                 If txtNo <= 1 Then Exit Sub
-                txtNo = txtNo - 1
                 txtNoLast = txtNo
+                txtNo = txtNo - 1
 
 12:
                 If Form1_Commandi(txtNo).Visible = False Or Form1_Pt(txtNo).Text = "" Or Form1_Pt(txtNo).Visible = False Then
@@ -394,7 +394,7 @@ L1:
 
         Dim dInfo As IO.FileInfo = New IO.FileInfo(Form4_Text2(0).Text & Form4_Text2(1).Text)
         Dim st As String
-        If dInfo.Attributes = FileAttributes.ReadOnly Then
+        If (dInfo.Attributes And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then
             st = "Read Only"
         Else
             st = "Read/Write"
@@ -505,7 +505,7 @@ L0:
 
         Dim dInfo As IO.FileInfo = New IO.FileInfo(Form4_Text2(0).Text & Form4_Text2(1).Text)
         Dim st As String
-        If dInfo.Attributes = FileAttributes.ReadOnly Then
+        If (dInfo.Attributes And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then
             st = "Read Only"
         Else
             st = "Read/Write"
@@ -1272,7 +1272,7 @@ L1:
         If ty <> "" Then
             If (Strings.Left(ty, 3) = "wsf" Or Strings.Left(ty, 3) = "wsr" Or Strings.Left(ty, 3) = "wsb") And Strings.Right(ty, 3) = "dat" Then
                 RichText1.Width = 620 + DemW
-                RichText2.Width = 293 + DemW
+                RichText2.Width = 293
             End If
         End If
 

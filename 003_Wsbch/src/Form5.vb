@@ -43,9 +43,8 @@ Public Class Form5
     End Sub
 
     Private Sub Command1_Click(sender As Object, e As EventArgs) Handles Command1.Click
-        ' Any error is skipped and execution continues with the next line, so a failed step leaves
-        ' the text partly replaced or unchanged.
-        On Error Resume Next
+        ' Any error goes to Label10, so a failed step leaves the text unchanged.
+        On Error GoTo Label10
         Cursor.Current = Cursors.WaitCursor
         If RichText1.Text = "" Then
             GoTo Label10
@@ -111,7 +110,7 @@ Label10:
     Private Sub Command5_Click(sender As Object, e As EventArgs) Handles Command5.Click
         'Reverse
         Dim i, i1 As Integer
-        ' This holds at most 10001 lines; a longer text throws.
+        ' This holds 10001 lines and grows for a longer text.
         Dim line(10000) As String
         If RichText1.Text = "" Then
             Exit Sub
@@ -119,6 +118,7 @@ Label10:
         Dim strReader As StringReader = New StringReader(RichText1.Text)
         i = 0
         While strReader.Peek() > -1
+            If i > UBound(line) Then ReDim Preserve line(2 * i)
             line(i) = strReader.ReadLine()
             i = i + 1
         End While
@@ -140,8 +140,8 @@ Label10:
         'Copy
         s1 = RichText2.Text
         Clipboard.Clear()
-        ' SetText throws when RichText2 is empty.
-        Clipboard.SetText(s1)
+        ' SetText throws on an empty string, so an empty RichText2 only clears the clipboard.
+        If s1 <> "" Then Clipboard.SetText(s1)
     End Sub
 
 

@@ -46,9 +46,9 @@ ByRef lpExitCode As UInt32) As Boolean
     Public Declare Function TerminateProcess Lib "kernel32" (ByVal hProcess As IntPtr, _
 ByVal uExitCode As UInt32) As Boolean
 
-    Public Declare Function lopen Lib "kernel32" Alias "_lopen" (ByVal lpPathName As String, ByVal iReadWrite As Long) As Long
-    Public Declare Function GetLastError Lib "kernel32" () As Long
-    Public Declare Function lclose Lib "kernel32" Alias "_lclose" (ByVal hFile As Long) As Long
+    Public Declare Function lopen Lib "kernel32" Alias "_lopen" (ByVal lpPathName As String, ByVal iReadWrite As Integer) As Integer
+    Public Declare Function GetLastError Lib "kernel32" () As Integer
+    Public Declare Function lclose Lib "kernel32" Alias "_lclose" (ByVal hFile As Integer) As Integer
     Public Declare Function GetSystemMenu Lib "user32" (ByVal hwnd As IntPtr, ByVal bRevert As Boolean) As IntPtr
     Public Declare Function GetWindowThreadProcessId Lib "user32" (ByVal hwnd As IntPtr, ByRef lpdwprocessid As UInt32) As Boolean
     Public Declare Function DeleteMenu Lib "user32" (ByVal hMenu As IntPtr, ByVal nPosition As Integer, ByVal wFlags As Integer) As Boolean
@@ -343,7 +343,7 @@ ByVal uExitCode As UInt32) As Boolean
     End Function
     '2017.08.31 %%%
     Function IsFileAlreadyOpen(ByVal FileName As String) As Boolean
-        Dim hFile As Long, LastError As Long
+        Dim hFile As Integer, LastError As Long
 
         LastError = 0
         ' API を使用してファイルを開く

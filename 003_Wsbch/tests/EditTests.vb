@@ -89,6 +89,12 @@ Public Class EditTests
         Form4.Command10_1.PerformClick()
         Assert.Equal(1, txtNo)
         Assert.Equal("a.dat", Form4.Text2_1.Text)
+        ' With nothing to open before it, the entry stays the current one.
+        Form1_Pt(1).Text = ""
+        Form1_Pt(2).Text = ""
+        Open(3)
+        Form4.Command10_1.PerformClick()
+        Assert.Equal(3, txtNo)
     End Sub
 
     <Fact>
@@ -235,7 +241,7 @@ Public Class EditTests
         File.WriteAllText(dir & "wsbA.dat", "bench", sjis)
         Form1_Ia(3).Text = "wsbA.dat"
         Open(3)
-        Assert.Equal(293 + Form4.Width - 930, Form4.RichText2.Width)
+        Assert.Equal({620 + Form4.Width - 930, 293}, {Form4.RichText1.Width, Form4.RichText2.Width})
         Form4.RichText1.SelectAll()
         Form4.CopyCToolStripMenuItem.PerformClick()
         Assert.Equal("bench", Clipboard.GetText())

@@ -23,6 +23,13 @@ Public Class ReplaceTests
         Form4.Command11.PerformClick()
         Form5.Command1.PerformClick()
         Assert.Equal("aaa|bbbbbb", Form4.RichText1.Text)
+        ' A search text that is no valid pattern leaves the text as it is.
+        Form4.RichText1.Text = "a[b"
+        Form4.RichText1.SelectionLength = 0
+        Form4.Command11.PerformClick()
+        Form5.RichText1.Text = "[b"
+        Form5.Command1.PerformClick()
+        Assert.Equal("a[b", Form4.RichText1.Text)
     End Sub
 
     <Fact>
@@ -57,6 +64,8 @@ Public Class ReplaceTests
         Assert.Equal(Form5.RichText2.Text, Clipboard.GetText())
         Form5.Command4_1.PerformClick()
         Assert.Equal("", Form5.RichText2.Text)
+        Form5.Command16.PerformClick()
+        Assert.Equal("", Clipboard.GetText())
         Form5.Command4_0.PerformClick()
         Assert.Equal("", Form5.RichText1.Text)
         Form5.Command12.PerformClick()
