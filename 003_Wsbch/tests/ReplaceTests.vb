@@ -23,7 +23,7 @@ Public Class ReplaceTests
         Form4.Command11.PerformClick()
         Form5.Command1.PerformClick()
         Assert.Equal("aaa|bbbbbb", Form4.RichText1.Text)
-        ' A search text that is no valid pattern leaves the text as it is.
+        ' After that match, a search text that is no valid pattern leaves the text as it is.
         Form4.RichText1.Text = "a[b"
         Form4.RichText1.SelectionLength = 0
         Form4.Command11.PerformClick()
