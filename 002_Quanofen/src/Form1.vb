@@ -59,9 +59,9 @@ Public Class Form1
             For Each item In netip
                 '有効なネットワークアダプタの場合のみに処理を行う
                 If item.OperationalStatus = OperationalStatus.Up Then
+                    If int = 19 Then Exit For
                     '物理アドレスの取得
                     Dim physAddr As PhysicalAddress = item.GetPhysicalAddress()
-                    If int = 19 Then Exit For
                     int += 1
                     ArrTextBox(int).Text = physAddr.ToString()
                     If ArrTextBox(int).Text <> "" Then
