@@ -27,7 +27,7 @@ Public Class Form1
         Form1_Oc = New TextBox(100) {}
         Form1_Od = New TextBox(100) {}
         Form1_Oe = New TextBox(100) {}
-        Form1_Oft = New TextBox(100) {}
+        Form1_Of = New TextBox(100) {}
         Form1_Og = New TextBox(100) {}
         Form1_Checki = New CheckBox(100) {}
         Form1_Commandi = New Button(100) {}
@@ -52,7 +52,7 @@ Public Class Form1
             Next
             Form1_Ia(i) = cols(0) : Form1_Ib(i) = cols(1) : Form1_Ic(i) = cols(2) : Form1_Id(i) = cols(3)
             Form1_Oa(i) = cols(4) : Form1_Ob(i) = cols(5) : Form1_Oc(i) = cols(6) : Form1_Od(i) = cols(7)
-            Form1_Oe(i) = cols(8) : Form1_Oft(i) = cols(9) : Form1_Og(i) = cols(10)
+            Form1_Oe(i) = cols(8) : Form1_Of(i) = cols(9) : Form1_Og(i) = cols(10)
         Next
 
         Form1_Option1 = GetControlArrayByName(0, 2, Me, "Option1_")
@@ -79,7 +79,7 @@ Public Class Form1
 
     ' The input and output boxes of entry i, Ia to Og.
     Private Function Cols(ByVal i As Integer) As TextBox()
-        Return {Form1_Ia(i), Form1_Ib(i), Form1_Ic(i), Form1_Id(i), Form1_Oa(i), Form1_Ob(i), Form1_Oc(i), Form1_Od(i), Form1_Oe(i), Form1_Oft(i), Form1_Og(i)}
+        Return {Form1_Ia(i), Form1_Ib(i), Form1_Ic(i), Form1_Id(i), Form1_Oa(i), Form1_Ob(i), Form1_Oc(i), Form1_Od(i), Form1_Oe(i), Form1_Of(i), Form1_Og(i)}
     End Function
 
     ' Scrolls the ticked page of 25 entries to the top of the list.

@@ -265,7 +265,7 @@ L1:
         End If
 
         If Form1_Option3(9).Checked = True Then
-            Form1.Chck(0, RichText1.Width + 50, Form1_Pt(txtNo), Form1_Oft(txtNo))
+            Form1.Chck(0, RichText1.Width + 50, Form1_Pt(txtNo), Form1_Of(txtNo))
             If lchck = 1 Then GoTo 20
         End If
 
@@ -341,7 +341,7 @@ L1:
                 If Form1_Option3(6).Checked = True Then s1 = Form1_Pt(txtNo).Text & Form1_Oc(txtNo).Text
                 If Form1_Option3(7).Checked = True Then s1 = Form1_Pt(txtNo).Text & Form1_Od(txtNo).Text
                 If Form1_Option3(8).Checked = True Then s1 = Form1_Pt(txtNo).Text & Form1_Oe(txtNo).Text
-                If Form1_Option3(9).Checked = True Then s1 = Form1_Pt(txtNo).Text & Form1_Oft(txtNo).Text
+                If Form1_Option3(9).Checked = True Then s1 = Form1_Pt(txtNo).Text & Form1_Of(txtNo).Text
                 If Form1_Option3(10).Checked = True Then s1 = Form1_Pt(txtNo).Text & Form1_Og(txtNo).Text
         End Select
 
@@ -449,7 +449,7 @@ L0:
                 If Form1_Option3(6).Checked = True Then s1 = Form1_Pt(txtNo).Text & Form1_Oc(txtNo).Text
                 If Form1_Option3(7).Checked = True Then s1 = Form1_Pt(txtNo).Text & Form1_Od(txtNo).Text
                 If Form1_Option3(8).Checked = True Then s1 = Form1_Pt(txtNo).Text & Form1_Oe(txtNo).Text
-                If Form1_Option3(9).Checked = True Then s1 = Form1_Pt(txtNo).Text & Form1_Oft(txtNo).Text
+                If Form1_Option3(9).Checked = True Then s1 = Form1_Pt(txtNo).Text & Form1_Of(txtNo).Text
                 If Form1_Option3(10).Checked = True Then s1 = Form1_Pt(txtNo).Text & Form1_Og(txtNo).Text
         End Select
 
@@ -581,7 +581,7 @@ L0:
         If Form1_Option3(6).Checked = True Then Form1_Oc(txtNo).Text = ""
         If Form1_Option3(7).Checked = True Then Form1_Od(txtNo).Text = ""
         If Form1_Option3(8).Checked = True Then Form1_Oe(txtNo).Text = ""
-        If Form1_Option3(9).Checked = True Then Form1_Oft(txtNo).Text = ""
+        If Form1_Option3(9).Checked = True Then Form1_Of(txtNo).Text = ""
         If Form1_Option3(10).Checked = True Then Form1_Og(txtNo).Text = ""
         Form1.File1.Refresh()
 
@@ -648,7 +648,7 @@ L0:
             End If
 
             If Form1_Option3(9).Checked = True Then
-                Form1.Chck(1, RichText1.Width + 50, Form1_Pt(txtNo), Form1_Oft(txtNo))
+                Form1.Chck(1, RichText1.Width + 50, Form1_Pt(txtNo), Form1_Of(txtNo))
             End If
 
             If Form1_Option3(10).Checked = True Then
@@ -925,7 +925,7 @@ L0:
                 Form1.Chck(0, RichText1.Width + 50, Form1_Pt(txtNo), Form1_Oe(txtNo))
             ElseIf Form1.Combo1.Text = "f" Then
                 Form1_Option3(9).Checked = True
-                Form1.Chck(0, RichText1.Width + 50, Form1_Pt(txtNo), Form1_Oft(txtNo))
+                Form1.Chck(0, RichText1.Width + 50, Form1_Pt(txtNo), Form1_Of(txtNo))
             ElseIf Form1.Combo1.Text = "g" Then
                 Form1_Option3(10).Checked = True
                 Form1.Chck(0, RichText1.Width + 50, Form1_Pt(txtNo), Form1_Og(txtNo))
@@ -1127,8 +1127,8 @@ L1:
                                 If Form1_Oe(0).Text <> "" Then
                                     Form1_Oe(txtNo).Text = Mid(Form1_Ia(txtNo).Text, 1, fp - i) & "ote"
                                 End If
-                                If Form1_Oft(0).Text <> "" Then
-                                    Form1_Oft(txtNo).Text = Mid(Form1_Ia(txtNo).Text, 1, fp - i) & "otf"
+                                If Form1_Of(0).Text <> "" Then
+                                    Form1_Of(txtNo).Text = Mid(Form1_Ia(txtNo).Text, 1, fp - i) & "otf"
                                 End If
                                 If Form1_Og(0).Text <> "" Then
                                     Form1_Og(txtNo).Text = Mid(Form1_Ia(txtNo).Text, 1, fp - i) & "otg"
@@ -1141,7 +1141,7 @@ L1:
                                 Form1_Oc(txtNo).Text = Form1_Ia(txtNo).Text Or
                                 Form1_Od(txtNo).Text = Form1_Ia(txtNo).Text Or
                                 Form1_Oe(txtNo).Text = Form1_Ia(txtNo).Text Or
-                                Form1_Oft(txtNo).Text = Form1_Ia(txtNo).Text Or
+                                Form1_Of(txtNo).Text = Form1_Ia(txtNo).Text Or
                                 Form1_Og(txtNo).Text = Form1_Ia(txtNo).Text Then
                                     If Form1_Oa(0).Text <> "" Then
                                         Form1_Oa(txtNo).Text = Mid(Form1_Ia(txtNo).Text, 1, fp - i - 1) & "x.ota"
@@ -1158,8 +1158,8 @@ L1:
                                     If Form1_Oe(0).Text <> "" Then
                                         Form1_Oe(txtNo).Text = Mid(Form1_Ia(txtNo).Text, 1, fp - i - 1) & "x.ote"
                                     End If
-                                    If Form1_Oft(0).Text <> "" Then
-                                        Form1_Oft(txtNo).Text = Mid(Form1_Ia(txtNo).Text, 1, fp - i - 1) & "x.otf"
+                                    If Form1_Of(0).Text <> "" Then
+                                        Form1_Of(txtNo).Text = Mid(Form1_Ia(txtNo).Text, 1, fp - i - 1) & "x.otf"
                                     End If
                                     If Form1_Og(0).Text <> "" Then
                                         Form1_Og(txtNo).Text = Mid(Form1_Ia(txtNo).Text, 1, fp - i - 1) & "x.otg"
@@ -1179,7 +1179,7 @@ L1:
                 If Form1_Option3(6).Checked And txtNo > 0 Then Form1_Oc(txtNo).Text = Form4_Text2(1).Text
                 If Form1_Option3(7).Checked And txtNo > 0 Then Form1_Od(txtNo).Text = Form4_Text2(1).Text
                 If Form1_Option3(8).Checked And txtNo > 0 Then Form1_Oe(txtNo).Text = Form4_Text2(1).Text
-                If Form1_Option3(9).Checked And txtNo > 0 Then Form1_Oft(txtNo).Text = Form4_Text2(1).Text
+                If Form1_Option3(9).Checked And txtNo > 0 Then Form1_Of(txtNo).Text = Form4_Text2(1).Text
                 If Form1_Option3(10).Checked And txtNo > 0 Then Form1_Og(txtNo).Text = Form4_Text2(1).Text
         End Select
     End Sub

@@ -147,7 +147,7 @@ ByVal uExitCode As UInt32) As Boolean
     Public Form1_Oc() As TextBox
     Public Form1_Od() As TextBox
     Public Form1_Oe() As TextBox
-    Public Form1_Oft() As TextBox
+    Public Form1_Of() As TextBox
     Public Form1_Og() As TextBox
     Public Form1_Checki() As CheckBox
     Public Form1_Commandi() As Button
@@ -190,7 +190,7 @@ ByVal uExitCode As UInt32) As Boolean
         s &= vbCrLf & Form1_Oc(0).Text
         s &= vbCrLf & Form1_Od(0).Text
         s &= vbCrLf & Form1_Oe(0).Text
-        s &= vbCrLf & Form1_Oft(0).Text
+        s &= vbCrLf & Form1_Of(0).Text
         s &= vbCrLf & Form1_Og(0).Text
 
         If Form1_Option6(0).Checked = True Then

@@ -12,7 +12,7 @@ Public Class EditTests
         fx = fixture
         dir = fx.NewFolder() & "/"
         For i As Integer = 0 To 100
-            For Each t As TextBox In {Form1_Pt(i), Form1_Ia(i), Form1_Ib(i), Form1_Oa(i), Form1_Ob(i), Form1_Oc(i), Form1_Od(i), Form1_Oe(i), Form1_Oft(i), Form1_Og(i)}
+            For Each t As TextBox In {Form1_Pt(i), Form1_Ia(i), Form1_Ib(i), Form1_Oa(i), Form1_Ob(i), Form1_Oc(i), Form1_Od(i), Form1_Oe(i), Form1_Of(i), Form1_Og(i)}
                 t.Text = ""
             Next
         Next

@@ -11,7 +11,7 @@ Public Class Form1Tests
     Public Sub StartFillsEveryArray()
         Dim f As Wsbch.Form1 = fx.Main
         Assert.True(f.Visible)
-        For Each a As Array In New Array() {Form1_Pt, Form1_Ia, Form1_Ib, Form1_Ic, Form1_Id, Form1_Oa, Form1_Ob, Form1_Oc, Form1_Od, Form1_Oe, Form1_Oft, Form1_Og, Form1_Checki, Form1_Commandi}
+        For Each a As Array In New Array() {Form1_Pt, Form1_Ia, Form1_Ib, Form1_Ic, Form1_Id, Form1_Oa, Form1_Ob, Form1_Oc, Form1_Od, Form1_Oe, Form1_Of, Form1_Og, Form1_Checki, Form1_Commandi}
             Assert.Equal(101, a.Length)
         Next
         Assert.Equal({3, 4, 11, 4, 2, 3, 3, 4, 2}, {Form1_Option1.Length, Form1_Option2.Length, Form1_Option3.Length, Form1_Option5.Length, Form1_Option6.Length, Form1_Check4.Length, Form1_Sb.Length, Form1_Text1.Length, Form1_Text2.Length})
