@@ -70,7 +70,7 @@ Public Class Form4
     End Sub
 
 
-    Private Sub Button_18_Click(sender As Object, e As EventArgs) Handles Command18.Click
+    Private Sub Command18_Click(sender As Object, e As EventArgs) Handles Command18.Click
         s0 = RichText1.Text
         Dim xp As Long
         Dim lg As Long
@@ -1184,13 +1184,13 @@ L1:
         End Select
     End Sub
 
-    Private Sub Drive2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Drive1.SelectedIndexChanged
+    Private Sub Drive1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Drive1.SelectedIndexChanged
         ' Choosing a drive moves the folder list and the current drive to that drive's current
         ' folder.
         Dir1.Path = Drive1.Drive
         ChDrive(Drive1.Drive)
     End Sub
-    Private Sub Dir2_Change(sender As Object, e As EventArgs) Handles Dir1.Change
+    Private Sub Dir1_Change(sender As Object, e As EventArgs) Handles Dir1.Change
         ChDir(Dir1.Path)
     End Sub
 

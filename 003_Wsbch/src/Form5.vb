@@ -5,8 +5,8 @@ Public Class Form5
     Private Sub Form5_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         kload5 = 1
         Form5_Command4 = GetControlArrayByName(0, 1, Me, "Command4_")
-        For Each Button As Button In Form5_Command4
-            AddHandler Button.Click, AddressOf Command4_Click
+        For Each btn As Button In Form5_Command4
+            AddHandler btn.Click, AddressOf Command4_Click
         Next
         ' Setting True and then False makes the control apply False even though the property
         ' already reads False.

@@ -36,7 +36,7 @@ Public Class Form6
 
     End Sub
 
-    Private Sub Command2_Click(sender As System.Object, e As System.EventArgs) Handles Command1.Click
+    Private Sub Command1_Click(sender As System.Object, e As System.EventArgs) Handles Command1.Click
         ' Setting TopMost on and then off brings Form1 to the front without keeping it above other
         ' windows.
         Me.Hide()
@@ -46,7 +46,7 @@ Public Class Form6
         CursorPS(Me)
     End Sub
 
-    Private Sub Command2_Click_1(sender As System.Object, e As System.EventArgs) Handles Command2.Click
+    Private Sub Command2_Click(sender As System.Object, e As System.EventArgs) Handles Command2.Click
         Drive1.Refresh()
         Dir1.Refresh()
         List1.Refresh()
