@@ -1,7 +1,7 @@
 Module Module1
     'API' Const
-    Public Const VER_PLATForm_Win32_WinDOWS = 1
-    Public Const VER_PLATForm_Win32_NT = 2
+    Public Const VER_PLATFORM_WIN32_WINDOWS = 1
+    Public Const VER_PLATFORM_WIN32_NT = 2
     Public Const PROCESS_QUERY_INFORMATION As Long = 1024
     Public Const STILL_ACTIVE As Long = 259
     Public Const SYNCHRONIZE = &H100000
@@ -19,7 +19,7 @@ Module Module1
     Public Const SC_CLOSE = &HF060&
     Public Const SC_Line = &H5&
     Public Const MF_BYPOSITION = &H400&
-    Public Const KEY_inSERT As Integer = 45
+    Public Const KEY_INSERT As Integer = 45
     Public insMode As Integer
     Public Const EM_UNDO = &HC7
     Public Const CF_TEXT = 1
@@ -268,7 +268,7 @@ ByVal uExitCode As UInt32) As Boolean
     ''' </summary>
     Public Function GetControlArrayByName0(ByVal i0 As Integer, ByVal i1 As Integer, ByVal frm As System.Windows.Forms.Form, ByVal name0 As String, ByVal name As String) As Object
         Dim controls As New System.Collections.ArrayList()
-        Dim control As Object = FindControlByFieldName(frm, name0.ToString())
+        Dim control As Object = FindControlByFieldName(frm, name0)
 
         If Not (control Is Nothing) Then
             controls.Add(control)
@@ -486,13 +486,8 @@ ByVal uExitCode As UInt32) As Boolean
     'フォームの所定位置にカーソルを配置する 2019.08.28
     '--------------------------------------------------------------------------------------------------------
     Sub CursorPS(ByVal fm As System.Windows.Forms.Form)
-        Dim cv As New Point
-        cv = System.Windows.Forms.Cursor.Position
-        Dim cf As Point = fm.PointToClient(cv)
-        Dim X As Integer = cf.X 'screen に写っている位置による相対座標
-        Dim Y As Integer = cf.Y 'screen に写っている位置による相対座標
         ' The cursor lands 10 px right of and 20 px below the top-left of the client area,
-        ' whatever its earlier position was. The earlier position is not restored.
+        ' whatever its earlier position was.
         System.Windows.Forms.Cursor.Position = fm.PointToScreen(New Point(10, 20))
     End Sub
     ''' <summary>
