@@ -23,8 +23,7 @@ Public Class Form6
         'カレントディレクトリ配下のファイルをファイルリストに格納する関数呼び出し
         FileSearch(colFileList)
         'リストボックスにファイル名一覧を表示する
-        Dim cox As Integer = colFileList.Count
-        For i As Integer = 1 To cox
+        For i As Integer = 1 To colFileList.Count
             s1 = colFileList(i)
             If s1.Contains("cnt") = False And s1.Contains("mnt") = False Then
                 Dim FI = New FileInfo(si & s1)
@@ -55,14 +54,14 @@ Public Class Form6
 
         On Error Resume Next
 
-        ' Style 3 shows Yes/No/Cancel, which return 6, 7 and 2. Yes and No differ only in the
-        ' counter step further down. Cancel re-lists the folder and leaves the form open.
-        rt = MsgBox(msg16, 3, msg17)
-        If rt = 6 Then
+        ' Yes and No differ only in the counter step further down. Cancel re-lists the folder and
+        ' leaves the form open.
+        rt = MsgBox(msg16, vbYesNoCancel, msg17)
+        If rt = vbYes Then
             Form1.Option1_0.PerformClick()
-        ElseIf rt = 7 Then
+        ElseIf rt = vbNo Then
             Form1.Option1_0.PerformClick()
-        ElseIf rt = 2 Then
+        ElseIf rt = vbCancel Then
             Dir1_Change(Nothing, Nothing)
             GoTo 20
         End If
@@ -90,7 +89,6 @@ Public Class Form6
                 Else
                     PathName = sp & "\" & Mid(List1.Items(i), 20, Len(List1.Items(i)) - 19)
                 End If
-                Dim tf2 As New System.IO.FileInfo(PathName)
 
                 Form1.ReadPth(PathName, 0)
 
@@ -107,7 +105,7 @@ Public Class Form6
                 End If
 
                 ' For No, both counters go up by one before Wrt saves.
-                If rt = 7 Then
+                If rt = vbNo Then
                     Form1_Text2(0).Text = CStr(CInt(Form1_Text2(0).Text) + 1)
                     Form1_Text2(1).Text = CStr(CInt(Form1_Text2(1).Text) + 1)
                 End If
@@ -139,8 +137,8 @@ Public Class Form6
         If Strings.Right(si, 1) <> "\" Then si &= "\"
         fp = Len(si)
         rt = MsgBox(msg13, vbOKCancel, "Delete !")
-        ' MsgBox returns 2 for Cancel. Any other result deletes the selected files.
-        If rt <> 2 Then
+        ' Any result but Cancel deletes the selected files.
+        If rt <> vbCancel Then
             For i As Integer = 0 To List1.Items.Count - 1
                 If List1.GetSelected(i) = True Then
                     If Mid(si, fp, 1) = "\" Then
@@ -225,8 +223,7 @@ Public Class Form6
         'カレントディレクトリ配下のファイルをファイルリストに格納する関数呼び出し
         FileSearch(colFileList)
         'リストボックスにファイル名一覧を表示する
-        Dim cox As Integer = colFileList.Count
-        For i As Integer = 1 To cox
+        For i As Integer = 1 To colFileList.Count
             ' The filter reads the name lowercased, so it ignores case. Zero-length files are
             ' also left out, which Form6_Load does not do.
             s1 = colFileList(i).ToLower
