@@ -65,8 +65,8 @@ Public Class Form4
             End If
         End If
 
-        RichText1.Location = New System.Drawing.Size(1, 58)
-        RichText2.Location = New System.Drawing.Size(RichText1.Width + 1, 58)
+        RichText1.Location = New Point(1, 58)
+        RichText2.Location = New Point(RichText1.Width + 1, 58)
     End Sub
 
 
@@ -888,7 +888,7 @@ L0:
         ' "6" means closed. Text2_Click and Command7_MouseDown test for "5".
         If Command6.Text = "6" Then
             Command6.Text = "5"
-            Form4_Text2(0).BackColor = Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+            Form4_Text2(0).BackColor = Color.FromArgb(255, 255, 192)
             Form4_Text2(0).ReadOnly = False
             Command7.Visible = True
             Command12.Visible = True
@@ -1276,7 +1276,7 @@ L1:
             End If
         End If
 
-        RichText1.Location = New System.Drawing.Size(1, 58)
-        RichText2.Location = New System.Drawing.Size(RichText1.Width + 1, 58)
+        RichText1.Location = New Point(1, 58)
+        RichText2.Location = New Point(RichText1.Width + 1, 58)
     End Sub
 End Class

@@ -80,7 +80,7 @@ Return10:
             End If
         Next
 
-        ' This must give the same result as the check at 280, so the result goes back to the whole
+        ' This must give the same result as the check above, so the result goes back to the whole
         ' text or to the selection it came from.
         If Form4.RichText1.SelectedText = "" Then
             Form4.RichText1.Text = s1
