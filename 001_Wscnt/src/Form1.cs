@@ -1,5 +1,4 @@
 using System.Text;
-using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 
 namespace Wscnt
@@ -50,7 +49,7 @@ namespace Wscnt
                         StringBuilder[] sb = new StringBuilder[n + 1];
 
                         // StringBuilderをあらかじめ定義しておく
-                        for (int j = 0, loopTo = sb.Length - 1; j <= loopTo; j++)
+                        for (int j = 0; j < sb.Length; j++)
                             sb[j] = new StringBuilder();
 
                         // 1000000000文字バッファリング
@@ -66,7 +65,7 @@ namespace Wscnt
                             // Once fcount passes a multiple of buffile, later reads go to the next
                             // StringBuilder, so each builder holds roughly buffile characters or
                             // one read more.
-                            nsb = (long)Conversion.Int(fcount / (double)buffile);
+                            nsb = fcount / buffile;
                             bcount = sr.Read(cbuf, 0, cbuf.Length);
                             sb[(int)nsb].Append(cbuf, 0, (int)bcount);
                         }
@@ -77,8 +76,7 @@ namespace Wscnt
                         string Temp = "";
 
                         // バッファリングしたメモリの個数だけ繰り返し
-                        long nLoopTo = nsb;
-                        for (long j = 0L; j <= nLoopTo; j++)
+                        for (long j = 0L; j <= nsb; j++)
                         {
                             // 改行コードごとに分割
                             arr1 = System.Text.RegularExpressions.Regex.Split(sb[(int)j].ToString(), @"\r\n|\n");
@@ -103,7 +101,7 @@ namespace Wscnt
                             }
 
                             // 行の格納用配列に行分割した配列のうち終端の空行以外を格納する
-                            for (int k = 0, loopTo1 = arr1.Length - 2; k <= loopTo1; k++)
+                            for (int k = 0; k <= arr1.Length - 2; k++)
                             {
                                 // arr doubles before it fills, so one slot is always free after the lines.
                                 if (i + 1L == arr.Length)
@@ -124,10 +122,9 @@ namespace Wscnt
                         }
 
                         // 行の格納用配列を要素数に合わせて再定義する
-                        var arrTemp = arr;
                         // arr is cut down to i + 1 entries, keeping the i lines stored and one
                         // empty slot after them.
-                        Utils.CopyArray(arrTemp, arr = new string[(int)(i - 0L) + 1]);
+                        arr = (string[])Utils.CopyArray(arr, new string[(int)i + 1]);
                     }
                     else
                     {
@@ -166,7 +163,7 @@ namespace Wscnt
                         {
                             // 値を保管する
                             string s1 = s.Trim();
-                            if ((s1 ?? "") != "")
+                            if (s1 != "")
                             {
                                 ListBox1.Items.Add(s1);
                                 lg += 1L;
@@ -198,12 +195,12 @@ namespace Wscnt
                     {
                         // A "c" on the last line, or on the line before an empty trailing entry,
                         // marks the file as complete; only then are kread and mcnt set.
-                        if (((arr[arr.Length - 2]).Trim() ?? "") == "c")
+                        if (arr[arr.Length - 2].Trim() == "c")
                         {
                             kread = 1;
                             mcnt = k1;
                         }
-                        else if ((arr[arr.Length - 1] ?? "") != "" && ((arr[arr.Length - 1]).Trim() ?? "") == "c")
+                        else if ((arr[arr.Length - 1] ?? "") != "" && arr[arr.Length - 1].Trim() == "c")
                         {
                             kread = 1;
                             mcnt = k1;
@@ -226,7 +223,7 @@ namespace Wscnt
                 // エラー処理
                 sr?.Close();
                 kskp = 1;
-                ncnt = (int)System.Math.Round(System.Math.Max(ncnt0, 1d));
+                ncnt = System.Math.Max(ncnt0, 1);
             }
         }
         public void Read1()
@@ -242,7 +239,7 @@ namespace Wscnt
                 // warning instead of skipping silently.
                 if (fl.Length > 4294967295L)
                 {
-                    System.Windows.Forms.MessageBox.Show(Conversions.ToString(msg_c6), "Caution", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning);
+                    System.Windows.Forms.MessageBox.Show(msg_c6, "Caution", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning);
                     sr.Close();
                     kread = 1;
                     return;
@@ -266,7 +263,7 @@ namespace Wscnt
                     {
                         // 値を保管する
                         string s1 = s.Trim();
-                        if ((s1 ?? "") != "")
+                        if (s1 != "")
                         {
                             ListBox1.Items.Add(s1);
                             lg += 1L;
@@ -291,11 +288,11 @@ namespace Wscnt
                 if (arr1.Length >= 2)
                 {
                     // On the end marker only mcnt1 is set here; kread stays unchanged.
-                    if (((arr1[arr1.Length - 2]).Trim() ?? "") == "c")
+                    if (arr1[arr1.Length - 2].Trim() == "c")
                     {
                         mcnt1 = (int)k;
                     }
-                    else if ((arr1[arr1.Length - 1] ?? "") != "" && ((arr1[arr1.Length - 1]).Trim() ?? "") == "c")
+                    else if ((arr1[arr1.Length - 1] ?? "") != "" && arr1[arr1.Length - 1].Trim() == "c")
                     {
                         mcnt1 = (int)k;
                     }
@@ -313,7 +310,7 @@ namespace Wscnt
         {
             // Right-clicking sets the third state only while CheckBox6a is ticked; a left click
             // turns any state that is not Unchecked into Checked.
-            if (CheckBox6a.Checked is true)
+            if (CheckBox6a.Checked)
             {
                 if (e.Button == System.Windows.Forms.MouseButtons.Right)
                 {
@@ -336,7 +333,7 @@ namespace Wscnt
         private void CheckBox5b_MouseDown(object sender, System.Windows.Forms.MouseEventArgs e)
         {
             // Same rule as CheckBox5a, depending on CheckBox6b.
-            if (CheckBox6b.Checked is true)
+            if (CheckBox6b.Checked)
             {
                 if (e.Button == System.Windows.Forms.MouseButtons.Right)
                 {
@@ -359,7 +356,7 @@ namespace Wscnt
         private void CheckBox5c_MouseDown(object sender, System.Windows.Forms.MouseEventArgs e)
         {
             // Same rule as CheckBox5a, depending on CheckBox6c.
-            if (CheckBox6c.Checked is true)
+            if (CheckBox6c.Checked)
             {
                 if (e.Button == System.Windows.Forms.MouseButtons.Right)
                 {
