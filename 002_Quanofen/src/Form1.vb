@@ -100,7 +100,7 @@ Public Class Form1
             ' Left receives -1 and throws.
             str = Strings.Left(strary(0), scol - 1)
 
-            If ComboBox1.Text = "Security Key" And (str = "VID_096E" Or str = "VID_1050" Or str = "VID_18D1" Or str = "VID_096E") Then
+            If ComboBox1.Text = "Security Key" And (str = "VID_096E" Or str = "VID_1050" Or str = "VID_18D1") Then
                 Imax = strary(0).Length
                 scol = InStr(strary(0), "\")
                 ArrTextBox(int).Text = strary(0).Substring(scol, Imax - scol)
