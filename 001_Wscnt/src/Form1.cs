@@ -252,7 +252,7 @@ namespace Wscnt
                 // マイクロ手順単位での読み込み。後で配列要素数を削減する
                 nl = 0L;
                 nrr1[0] = 0;
-                long k = 1L;// マイクロ手順数
+                int k = 1;// マイクロ手順数
 
                 while (nl < arr1.Length - 2)
                 {
@@ -275,14 +275,14 @@ namespace Wscnt
                         break;
                     }
 
-                    nrr1[(int)k] = (int)nl;
+                    nrr1[k] = (int)nl;
                     // The second header token gives the block's line count, so nl moves past the
                     // header and its lines to the next header.
                     nl = nl + Conversions.ToInteger(ListBox1.Items[1]) + 1;
-                    k = k + 1L;
+                    k = k + 1;
                 }
 
-                nrr1[(int)k] = (int)nl;
+                nrr1[k] = (int)nl;
 
                 // 'cでエンドポイントを見つけた
                 if (arr1.Length >= 2)
@@ -290,11 +290,11 @@ namespace Wscnt
                     // On the end marker only mcnt1 is set here; kread stays unchanged.
                     if (arr1[arr1.Length - 2].Trim() == "c")
                     {
-                        mcnt1 = (int)k;
+                        mcnt1 = k;
                     }
                     else if ((arr1[arr1.Length - 1] ?? "") != "" && arr1[arr1.Length - 1].Trim() == "c")
                     {
-                        mcnt1 = (int)k;
+                        mcnt1 = k;
                     }
                 }
             }
